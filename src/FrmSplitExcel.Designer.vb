@@ -183,6 +183,8 @@ Partial Class frmSplitExcel
         '
         'TabPage3
         '
+        Me.TabPage3.Controls.Add(Me.txtPrefixConnect)
+        Me.TabPage3.Controls.Add(Me.txtPostfixConnect)
         Me.TabPage3.Controls.Add(Me.lblCreateExcelState)
         Me.TabPage3.Controls.Add(Me.gbxSaveFileType)
         Me.TabPage3.Controls.Add(Me.btnNext)
@@ -369,15 +371,14 @@ Partial Class frmSplitExcel
         '
         'txtPostfixConnect
         '
-        Me.txtPostfixConnect.Dock = System.Windows.Forms.DockStyle.Right
-        Me.txtPostfixConnect.Location = New System.Drawing.Point(576, 24)
+        Me.txtPostfixConnect.Location = New System.Drawing.Point(365, 130)
         Me.txtPostfixConnect.Name = "txtPostfixConnect"
         Me.txtPostfixConnect.Size = New System.Drawing.Size(65, 21)
         Me.txtPostfixConnect.TabIndex = 14
         '
         'txtPrefixConnect
         '
-        Me.txtPrefixConnect.Location = New System.Drawing.Point(579, 25)
+        Me.txtPrefixConnect.Location = New System.Drawing.Point(160, 130)
         Me.txtPrefixConnect.Name = "txtPrefixConnect"
         Me.txtPrefixConnect.Size = New System.Drawing.Size(62, 21)
         Me.txtPrefixConnect.TabIndex = 15

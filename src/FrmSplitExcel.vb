@@ -1,8 +1,8 @@
 Imports Excel = Microsoft.Office.Interop.Excel
 
 Public Class frmSplitExcel
-    Dim myApplication As Excel.Application
-    Dim oc As Class_CheckRegiter
+    Dim myApplication As New Excel.Application
+    Dim oc As New Class_CheckRegiter
     Dim myWorkBook As Excel.Workbook
     Dim myWorkSheet As Excel.Worksheet
     Dim myFoundRegister As Boolean
@@ -88,6 +88,7 @@ Public Class frmSplitExcel
 
         Next
 
+        Me.lblReadExcelState.Text = "The excel file has been read!!!"
 
     End Sub
 
@@ -119,6 +120,9 @@ Public Class frmSplitExcel
     End Sub
 
     Private Sub btnPrevious_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrevious.Click
+
+        tbcSteps.SelectedTab = TabPage2
+
     End Sub
 
     Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
@@ -215,6 +219,16 @@ Public Class frmSplitExcel
 
     End Sub
 
+    ' The part of the file name after the sheet name: the connector and the name, when the name
+    ' is longer than vMinLength; else nothing.
+    Private Function CreateNameSeparateString(ByVal vName As String, ByVal vConnect As String, ByVal vMinLength As Int32) As String
+        If Len(vName) > vMinLength Then
+            Return vConnect + vName
+        Else
+            Return ""
+        End If
+    End Function
+
     Private Function CheckRegisterCode(ByVal e As String) As Boolean
 
     End Function
@@ -226,6 +240,11 @@ Public Class frmSplitExcel
                                                             ByVal Filename As String, _
                                                             ByVal Password As String, _
                                                              ByVal vExcelFormat As Excel.XlFileFormat)
+
+        ' Copy with no place given puts the sheet into a new workbook, which becomes the active one.
+        warksheet.Copy()
+        myApplication.ActiveWorkbook.SaveAs(Filename, vExcelFormat, Password)
+        myApplication.ActiveWorkbook.Close()
 
     End Sub
 
@@ -242,6 +261,19 @@ Public Class frmSplitExcel
     End Sub
 
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
+
+        MessageBox.Show(Me.Text + " " + Application.ProductVersion, "About")
+
+    End Sub
+
+    Private Sub chkSelectAll_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkSelectAll.CheckedChanged
+        Dim current As Control
+
+        For Each current In Me.Panel1.Controls
+            If current.GetType Is GetType(CheckBox) Then
+                CType(current, CheckBox).Checked = Me.chkSelectAll.Checked
+            End If
+        Next
 
     End Sub
 End Class
