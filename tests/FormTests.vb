@@ -43,6 +43,15 @@ Public Class FormTests
         button.PerformClick()
     End Sub
 
+    ' Step 3: the folder made for this test, and both connectors "_".
+    Private Sub NameFiles(ByVal prefix As String, ByVal postfix As String)
+        form.txtShowSaveFilePath.Text = folder
+        form.txtNamePrefix.Text = prefix
+        form.txtPrefixConnect.Text = "_"
+        form.txtNamePostfix.Text = postfix
+        form.txtPostfixConnect.Text = "_"
+    End Sub
+
     Private Function Row(ByVal s As Integer) As CheckBox
         Return CType(form.Panel1.Controls("cbAvailableOnPanel1" & s), CheckBox)
     End Function
@@ -77,11 +86,7 @@ Public Class FormTests
         OpenWorkbook()
         Row(1).Checked = True
         Row(6).Checked = True
-        form.txtShowSaveFilePath.Text = folder
-        form.txtNamePrefix.Text = "AB"
-        form.txtPrefixConnect.Text = "_"
-        form.txtNamePostfix.Text = "CD"
-        form.txtPostfixConnect.Text = "_"
+        NameFiles("AB", "CD")
         Click(form.btnCreateFile)
 
         For Each s In {1, 6}
@@ -101,11 +106,7 @@ Public Class FormTests
     Public Sub CreateFileWritesXlsAndLeavesOutOneCharacterNames()
         OpenWorkbook()
         Row(3).Checked = True
-        form.txtShowSaveFilePath.Text = folder
-        form.txtNamePrefix.Text = "A"
-        form.txtPrefixConnect.Text = "_"
-        form.txtNamePostfix.Text = "C"
-        form.txtPostfixConnect.Text = "_"
+        NameFiles("A", "C")
         form.rbnSaveXls.Checked = True
         Click(form.btnCreateFile)
 
