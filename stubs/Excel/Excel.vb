@@ -37,7 +37,7 @@ End Class
 
 Public Class Workbook
     Friend ReadOnly ExcelApplication As Application
-    Friend Book As IWorkbook
+    Friend ReadOnly Book As IWorkbook
 
     Friend Sub New(ByVal app As Application, ByVal book As IWorkbook)
         ExcelApplication = app
