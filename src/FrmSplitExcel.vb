@@ -28,6 +28,12 @@ Public Class frmSplitExcel
         Dim vY As Int32
 
 
+        ' A workbook read before is closed, and its rows leave Step 2.
+        If Me.myWorkBook IsNot Nothing Then
+            Me.myWorkBook.Close()
+            Me.myWorkBook = Nothing
+        End If
+        Panel1.Controls.Clear()
         Me.myWorkBook = myApplication.Workbooks.Open(Me.txtFilePathName.Text)
 
         vY = 128
@@ -175,10 +181,10 @@ Public Class frmSplitExcel
 
                     Dim test As Process
 
-                    ' This ends every process named excel on the machine, not only the one this
-                    ' form opened.
+                    ' This ends every process named excel on the machine but the one that holds
+                    ' this form's workbook.
                     For Each test In Process.GetProcessesByName("excel")
-                        test.Kill()
+                        If test.Id <> MyExcelProcessId() Then test.Kill()
                     Next
 
 
@@ -199,7 +205,7 @@ Public Class frmSplitExcel
 
 
                     For Each test In Process.GetProcessesByName("excel")
-                        test.Kill()
+                        If test.Id <> MyExcelProcessId() Then test.Kill()
                     Next
 
                 End If
@@ -213,7 +219,7 @@ Public Class frmSplitExcel
         Me.lblCreateExcelState.Text = "Each excel file has been created in your folder!!!"
 
         For Each test In Process.GetProcessesByName("excel")
-            test.Kill()
+            If test.Id <> MyExcelProcessId() Then test.Kill()
         Next
         myTimer.Stop()
 
@@ -227,6 +233,15 @@ Public Class frmSplitExcel
         Else
             Return ""
         End If
+    End Function
+
+    Private Declare Function GetWindowThreadProcessId Lib "user32" (ByVal hWnd As IntPtr, ByRef lpdwProcessId As Int32) As Int32
+
+    ' The id of the Excel process behind myApplication, found from its main window.
+    Private Function MyExcelProcessId() As Int32
+        Dim vProcessId As Int32
+        GetWindowThreadProcessId(New IntPtr(myApplication.Hwnd), vProcessId)
+        Return vProcessId
     End Function
 
     Private Function CheckRegisterCode(ByVal e As String) As Boolean

@@ -10,6 +10,8 @@ End Enum
 Public Class Application
     Public ReadOnly Property Workbooks As Workbooks
     Public Property ActiveWorkbook As Workbook
+    ' No Excel window stands behind this stand-in.
+    Public ReadOnly Property Hwnd As Integer = 0
 
     Public Sub New()
         Workbooks = New Workbooks(Me)
