@@ -98,7 +98,7 @@ Public Class frmSplitExcel
 
     End Sub
 
-    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub frmSplitExcel_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         ' The workbook is closed only if one was opened, and this happens before the application
         ' quits.
         If Me.myWorkBook IsNot Nothing Then
