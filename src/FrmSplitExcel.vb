@@ -251,13 +251,13 @@ Public Class frmSplitExcel
     Private Function MultipleWorksheetsIsChecked() As Boolean
     End Function
 
-    Private Sub SaveSplitedWksAsXlsx(ByVal warksheet As Excel.Worksheet, _
+    Private Sub SaveSplitedWksAsXlsx(ByVal worksheet As Excel.Worksheet, _
                                                             ByVal Filename As String, _
                                                             ByVal Password As String, _
                                                              ByVal vExcelFormat As Excel.XlFileFormat)
 
         ' Copy with no place given puts the sheet into a new workbook, which becomes the active one.
-        warksheet.Copy()
+        worksheet.Copy()
         myApplication.ActiveWorkbook.SaveAs(Filename, vExcelFormat, Password)
         myApplication.ActiveWorkbook.Close()
 
