@@ -194,10 +194,10 @@ Public Class frmSplitExcel
                         DestName = txtShowSaveFilePath.Text + "\" + vFilePrefix + TargetName + CreateNameSeparateString(txtNamePostfix.Text, txtPostfixConnect.Text, 1) + ".xlsx"
                         ' The sheet is looked up by the text in the name box, so that text must
                         ' still match an existing sheet name.
-                        SaveSplitedWksAsXlsx(Me.myWorkBook.Sheets.Item(TargetName), DestName, "", Excel.XlFileFormat.xlWorkbookDefault)
+                        SaveSplitedWksAs(Me.myWorkBook.Sheets.Item(TargetName), DestName, "", Excel.XlFileFormat.xlWorkbookDefault)
                     Else
                         DestName = txtShowSaveFilePath.Text + "\" + vFilePrefix + TargetName + CreateNameSeparateString(txtNamePostfix.Text, txtPostfixConnect.Text, 1) + ".xls"
-                        SaveSplitedWksAsXlsx(Me.myWorkBook.Sheets.Item(TargetName), DestName, "", Excel.XlFileFormat.xlExcel8)
+                        SaveSplitedWksAs(Me.myWorkBook.Sheets.Item(TargetName), DestName, "", Excel.XlFileFormat.xlExcel8)
                     End If
 
 
@@ -251,7 +251,7 @@ Public Class frmSplitExcel
     Private Function MultipleWorksheetsIsChecked() As Boolean
     End Function
 
-    Private Sub SaveSplitedWksAsXlsx(ByVal worksheet As Excel.Worksheet, _
+    Private Sub SaveSplitedWksAs(ByVal worksheet As Excel.Worksheet, _
                                                             ByVal Filename As String, _
                                                             ByVal Password As String, _
                                                              ByVal vExcelFormat As Excel.XlFileFormat)
