@@ -179,12 +179,12 @@ Public Class frmSplitExcel
                     TargetName = Me.Panel1.Controls.Item(I + 1).Text
 
 
-                    Dim test As Process
+                    Dim excelProcess As Process
 
                     ' This ends every process named excel on the machine but the one that holds
                     ' this form's workbook.
-                    For Each test In Process.GetProcessesByName("excel")
-                        If test.Id <> MyExcelProcessId() Then test.Kill()
+                    For Each excelProcess In Process.GetProcessesByName("excel")
+                        If excelProcess.Id <> MyExcelProcessId() Then excelProcess.Kill()
                     Next
 
 
@@ -204,8 +204,8 @@ Public Class frmSplitExcel
                     releaseObject(DestName)
 
 
-                    For Each test In Process.GetProcessesByName("excel")
-                        If test.Id <> MyExcelProcessId() Then test.Kill()
+                    For Each excelProcess In Process.GetProcessesByName("excel")
+                        If excelProcess.Id <> MyExcelProcessId() Then excelProcess.Kill()
                     Next
 
                 End If
@@ -218,8 +218,8 @@ Public Class frmSplitExcel
 
         Me.lblCreateExcelState.Text = "Each excel file has been created in your folder!!!"
 
-        For Each test In Process.GetProcessesByName("excel")
-            If test.Id <> MyExcelProcessId() Then test.Kill()
+        For Each excelProcess In Process.GetProcessesByName("excel")
+            If excelProcess.Id <> MyExcelProcessId() Then excelProcess.Kill()
         Next
         myTimer.Stop()
 
